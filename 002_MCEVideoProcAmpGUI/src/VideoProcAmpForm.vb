@@ -1,0 +1,118 @@
+Option Compare Text
+Option Explicit On
+
+Imports FSFWRAPLib
+
+Public Class VideoProcAmpForm
+
+    Private m_SendingCommand As Boolean = False
+
+    <STAThread()> Public Shared Sub Main()
+        Application.Run(New VideoProcAmpForm)
+    End Sub
+
+    ' Constructors
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        AddHandler Me.cmbRegFilter.SelectedIndexChanged, AddressOf cmbRegFilter_SelectedIndexChanged
+    End Sub
+
+
+#Region " Reference Counters "
+    Const lcBrightness As Integer = 0
+    Const lcContrast As Integer = 1
+    Const lcHue As Integer = 2
+    Const lcSaturation As Integer = 3
+    Const lcSharpness As Integer = 4
+    Const lcGamma As Integer = 5
+    Const lcColorEnable As Integer = 6
+    Const lcWhiteBalance As Integer = 7
+    Const lcBacklightComp As Integer = 8
+#End Region
+
+
+    Private Sub timStartup_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles timStartup.Tick
+        Dim i As IFilterClass
+        Dim j As New FilterCatEnumerator
+        Dim strLastFilter As String
+        Dim k As Long
+
+        Me.timStartup.Enabled = False
+        Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
+
+        System.Windows.Forms.Application.DoEvents()
+
+        Me.Enabled = False
+        For Each i In j.Category("VideoProcAmp")
+            Me.cmbRegFilter.Items.Add(i.Name)
+        Next i
+
+        Me.Enabled = True
+
+        Me.RegFilterLabel.Enabled = True
+        Me.cmbRegFilter.Enabled = True
+
+        strLastFilter = CStr(MachineRegistry.GetRegistryValue("Filter", ""))
+        If strLastFilter <> "" Then
+            For k = 0 To Me.cmbRegFilter.Items.Count - 1
+                If Me.cmbRegFilter.Items(k) = strLastFilter Then
+                    Me.cmbRegFilter.SelectedIndex = k
+                    Exit For
+                End If
+            Next k
+        End If
+
+        Me.Cursor = System.Windows.Forms.Cursors.Default
+    End Sub
+
+#Region " Form Events "
+    Private Sub VideoProcAmpForm_Closing(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        With Me.cmdRestoreDefaults
+            If .Enabled = True Then
+                MachineRegistry.SetRegistryValue("Filter", Me.cmbRegFilter.Text)
+                MachineRegistry.SetRegistryValue("Brightness", Me.sldBrightness.Value)
+                MachineRegistry.SetRegistryValue("Contrast", Me.sldContrast.Value)
+                MachineRegistry.SetRegistryValue("Saturation", Me.sldSaturation.Value)
+                MachineRegistry.SetRegistryValue("Hue", Me.sldHue.Value)
+                MachineRegistry.SetRegistryValue("Sharpness", Me.sldSharpness.Value)
+            End If
+        End With
+    End Sub
+    Private Sub cmdRestoreLastSaved_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles RestoreLastSavedButton.Click
+        cmbRegFilter_SelectedIndexChanged(eventSender, eventArgs)
+    End Sub
+    Private Sub cmdRestoreDefaults_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdRestoreDefaults.Click
+        Me.sldBrightness.Value = sldBrightness.Tag
+        Me.sldContrast.Value = sldContrast.Tag
+        Me.sldSaturation.Value = sldSaturation.Tag
+        Me.sldHue.Value = sldHue.Tag
+        Me.sldSharpness.Value = sldSharpness.Tag
+    End Sub
+    Private Sub sldBrightness_ValueChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles sldBrightness.ValueChanged
+        Me.txtBrightness.Text = CStr(Me.sldBrightness.Value)
+        SetPropertyValue(Me.sldBrightness, (lcBrightness))
+    End Sub
+
+    Private Sub sldHue_ValueChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles sldHue.ValueChanged
+        Me.HueTextBox.Text = CStr(Me.sldHue.Value)
+        SetPropertyValue(Me.sldHue, (lcHue))
+    End Sub
+    Private Sub sldContrast_ValueChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles sldContrast.ValueChanged
+        Me.txtContrast.Text = CStr(Me.sldContrast.Value)
+        SetPropertyValue(Me.sldContrast, (lcContrast))
+    End Sub
+    Private Sub sldSaturation_ValueChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles sldSaturation.ValueChanged
+        Me.SaturationTextBox.Text = CStr(Me.sldSaturation.Value)
+        SetPropertyValue(Me.sldSaturation, (lcSaturation))
+    End Sub
+    Private Sub sldSharpness_ValueChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles sldSharpness.ValueChanged
+        Me.SharpnessTextBox.Text = CStr(Me.sldSharpness.Value)
+        SetPropertyValue(Me.sldSharpness, (lcSharpness))
+    End Sub
+#End Region
+
+End Class
