@@ -58,4 +58,14 @@ Partial Module VideoProcAmpSetup
 
         Next
     End Sub
+
+    Sub Main()
+        ApplyVideoProcAmpSettings()
+    End Sub
+
+    ' Sets property nCol of the device to the value saved under valueName; with nothing saved it stays as it is.
+    Private Sub MutateSliderStruct(ByVal ts As FSFWRAPLib.VideoProcAmpInfo, ByVal nCol As Long, ByVal valueName As String)
+        Dim savedValue As Object = RegistryHelper.ReadRegistryValue(valueName, Nothing)
+        If Not IsNothing(savedValue) Then ts.Value(nCol) = savedValue
+    End Sub
 End Module

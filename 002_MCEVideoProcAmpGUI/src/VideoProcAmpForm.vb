@@ -6,6 +6,7 @@ Imports FSFWRAPLib
 Public Class VideoProcAmpForm
 
     Private m_SendingCommand As Boolean = False
+    Private m_PropertyInfo As VideoProcAmpInfo
 
     <STAThread()> Public Shared Sub Main()
         Application.Run(New VideoProcAmpForm)
@@ -112,6 +113,56 @@ Public Class VideoProcAmpForm
     Private Sub sldSharpness_ValueChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles sldSharpness.ValueChanged
         Me.SharpnessTextBox.Text = CStr(Me.sldSharpness.Value)
         SetPropertyValue(Me.sldSharpness, (lcSharpness))
+    End Sub
+#End Region
+
+#Region " Device "
+    ' Opens the chosen filter and sets each slider to its range, default and value: the one last saved when
+    ' this filter is the one saved (saved values may lie outside another device's range), else the device's.
+    Private Sub cmbRegFilter_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+        Dim i As IFilterClass
+        Dim graph As New QuartzTypeLib.FilgraphManager
+        Dim ctl As System.Windows.Forms.Control
+        Dim blnSavedFilter As Boolean = (MachineRegistry.GetRegistryValue("Filter", "") = Me.cmbRegFilter.Text)
+
+        For Each i In CType(New FilterCatEnumerator, IFilterCategory).Category("VideoProcAmp")
+            If i.Name = Me.cmbRegFilter.Text Then
+                m_PropertyInfo = New VideoProcAmpInfo
+                CType(m_PropertyInfo, IAMPropertyInfo).SetFilter(CType(i.Create(graph), QuartzTypeLib.IFilterInfo))
+
+                m_SendingCommand = True
+                SetSliderFromDevice(Me.sldBrightness, lcBrightness, "Brightness", blnSavedFilter)
+                SetSliderFromDevice(Me.sldContrast, lcContrast, "Contrast", blnSavedFilter)
+                SetSliderFromDevice(Me.sldSaturation, lcSaturation, "Saturation", blnSavedFilter)
+                SetSliderFromDevice(Me.sldHue, lcHue, "Hue", blnSavedFilter)
+                SetSliderFromDevice(Me.sldSharpness, lcSharpness, "Sharpness", blnSavedFilter)
+                m_SendingCommand = False
+
+                sldBrightness_ValueChanged(eventSender, eventArgs)
+                sldContrast_ValueChanged(eventSender, eventArgs)
+                sldSaturation_ValueChanged(eventSender, eventArgs)
+                sldHue_ValueChanged(eventSender, eventArgs)
+                sldSharpness_ValueChanged(eventSender, eventArgs)
+
+                For Each ctl In Me.Controls
+                    ctl.Enabled = True
+                Next ctl
+                Exit For
+            End If
+        Next i
+    End Sub
+
+    Private Sub SetSliderFromDevice(ByVal slider As System.Windows.Forms.TrackBar, ByVal lProperty As Integer, ByVal strValueName As String, ByVal blnSavedFilter As Boolean)
+        slider.Minimum = m_PropertyInfo.Minimum(lProperty)
+        slider.Maximum = m_PropertyInfo.Maximum(lProperty)
+        slider.Tag = m_PropertyInfo.DefaultValue(lProperty)
+        slider.Value = m_PropertyInfo.Value(lProperty)
+        If blnSavedFilter Then slider.Value = MachineRegistry.GetRegistryValue(strValueName, slider.Value)
+    End Sub
+
+    Private Sub SetPropertyValue(ByVal slider As System.Windows.Forms.TrackBar, ByVal lProperty As Integer)
+        If m_SendingCommand Then Exit Sub
+        m_PropertyInfo.Value(lProperty) = slider.Value
     End Sub
 #End Region
 
