@@ -138,6 +138,7 @@ Public Class VideoProcAmpForm
                 SetSliderFromDevice(Me.sldSharpness, lcSharpness, "Sharpness", blnSavedFilter)
                 m_SendingCommand = False
 
+                ' Fills the text boxes and sends the values, also where a slider's value did not change.
                 sldBrightness_ValueChanged(eventSender, eventArgs)
                 sldContrast_ValueChanged(eventSender, eventArgs)
                 sldSaturation_ValueChanged(eventSender, eventArgs)
