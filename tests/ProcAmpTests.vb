@@ -65,7 +65,7 @@ Public Class ProcAmpTests
         Dim form As VideoProcAmpForm = StartForm()
         Assert.Equal("Card B", form.cmbRegFilter.Text)
         Assert.Equal({-40, 150, 20, 90, 7}, Sliders(form))
-        Assert.Equal("90", form.HueTextBox.Text)
+        Assert.Equal("90", form.txtHue.Text)
         Assert.True(form.cmdRestoreDefaults.Enabled)
         Assert.Contains("Card B: 0 = -40", m_Output.ToString())
         Assert.Contains("Card B: 2 = 90", m_Output.ToString())
@@ -80,7 +80,7 @@ Public Class ProcAmpTests
         Assert.Equal({0, 255}, {form.sldBrightness.Minimum, form.sldBrightness.Maximum})
         Assert.Equal({-128, 127}, {form.sldHue.Minimum, form.sldHue.Maximum})
         Assert.Equal({128, 128, 128, 0, 8}, Sliders(form))
-        Assert.Equal("8", form.SharpnessTextBox.Text)
+        Assert.Equal("8", form.txtSharpness.Text)
         form.Dispose()
     End Sub
 
@@ -90,7 +90,7 @@ Public Class ProcAmpTests
         form.cmbRegFilter.Text = "Card A"
         form.sldHue.Value = 30
         form.sldSaturation.Value = 200
-        Assert.Equal("30", form.HueTextBox.Text)
+        Assert.Equal("30", form.txtHue.Text)
         Assert.EndsWith("Card A: 2 = 30" & Environment.NewLine & "Card A: 3 = 200" & Environment.NewLine, m_Output.ToString())
         form.Dispose()
     End Sub
@@ -111,7 +111,7 @@ Public Class ProcAmpTests
         Dim form As VideoProcAmpForm = StartForm()
         form.sldBrightness.Value = 60
         form.sldSharpness.Value = 2
-        form.RestoreLastSavedButton.PerformClick()
+        form.cmdRestoreLastSaved.PerformClick()
         Assert.Equal({-40, 150, 20, 90, 7}, Sliders(form))
         Assert.EndsWith("Card B: 4 = 7" & Environment.NewLine, m_Output.ToString())
         form.Dispose()

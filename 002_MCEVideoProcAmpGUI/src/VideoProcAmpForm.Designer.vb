@@ -13,7 +13,7 @@ Partial Class VideoProcAmpForm
     ' Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
-    Friend WithEvents SaturationTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents txtSaturation As System.Windows.Forms.TextBox
     Friend WithEvents timStartup As System.Windows.Forms.Timer
     Friend WithEvents cmdRestoreDefaults As System.Windows.Forms.Button
     Friend WithEvents txtContrast As System.Windows.Forms.TextBox
@@ -22,17 +22,17 @@ Partial Class VideoProcAmpForm
     Friend WithEvents sldSharpness As System.Windows.Forms.TrackBar
     Friend WithEvents lblHue As System.Windows.Forms.Label
     Friend WithEvents sldHue As System.Windows.Forms.TrackBar
-    Friend WithEvents HueTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents SaturationLabel As System.Windows.Forms.Label
+    Friend WithEvents txtHue As System.Windows.Forms.TextBox
+    Friend WithEvents lblSaturation As System.Windows.Forms.Label
     Friend WithEvents sldSaturation As System.Windows.Forms.TrackBar
-    Friend WithEvents ContrastLabel As System.Windows.Forms.Label
+    Friend WithEvents lblContrast As System.Windows.Forms.Label
     Friend WithEvents sldContrast As System.Windows.Forms.TrackBar
     Friend WithEvents sldBrightness As System.Windows.Forms.TrackBar
     Friend WithEvents lblBrightness As System.Windows.Forms.Label
-    Friend WithEvents RegFilterLabel As System.Windows.Forms.Label
-    Friend WithEvents RestoreLastSavedButton As System.Windows.Forms.Button
+    Friend WithEvents lblRegFilter As System.Windows.Forms.Label
+    Friend WithEvents cmdRestoreLastSaved As System.Windows.Forms.Button
     Friend WithEvents cmbRegFilter As System.Windows.Forms.ComboBox
-    Friend WithEvents SharpnessTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents txtSharpness As System.Windows.Forms.TextBox
 
     ' NOTE: the Windows Form Designer requires the following procedure
     ' It can be modified using the Windows Form Designer.
@@ -41,24 +41,24 @@ Partial Class VideoProcAmpForm
         Me.components = New System.ComponentModel.Container
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(VideoProcAmpForm))
         Me.cmbRegFilter = New System.Windows.Forms.ComboBox
-        Me.RegFilterLabel = New System.Windows.Forms.Label
+        Me.lblRegFilter = New System.Windows.Forms.Label
         Me.lblBrightness = New System.Windows.Forms.Label
         Me.sldBrightness = New System.Windows.Forms.TrackBar
         Me.sldContrast = New System.Windows.Forms.TrackBar
-        Me.ContrastLabel = New System.Windows.Forms.Label
+        Me.lblContrast = New System.Windows.Forms.Label
         Me.sldSaturation = New System.Windows.Forms.TrackBar
-        Me.SaturationLabel = New System.Windows.Forms.Label
+        Me.lblSaturation = New System.Windows.Forms.Label
         Me.sldHue = New System.Windows.Forms.TrackBar
         Me.lblHue = New System.Windows.Forms.Label
         Me.sldSharpness = New System.Windows.Forms.TrackBar
         Me.lblSharpness = New System.Windows.Forms.Label
         Me.txtBrightness = New System.Windows.Forms.TextBox
         Me.txtContrast = New System.Windows.Forms.TextBox
-        Me.SaturationTextBox = New System.Windows.Forms.TextBox
-        Me.HueTextBox = New System.Windows.Forms.TextBox
-        Me.SharpnessTextBox = New System.Windows.Forms.TextBox
+        Me.txtSaturation = New System.Windows.Forms.TextBox
+        Me.txtHue = New System.Windows.Forms.TextBox
+        Me.txtSharpness = New System.Windows.Forms.TextBox
         Me.cmdRestoreDefaults = New System.Windows.Forms.Button
-        Me.RestoreLastSavedButton = New System.Windows.Forms.Button
+        Me.cmdRestoreLastSaved = New System.Windows.Forms.Button
         Me.timStartup = New System.Windows.Forms.Timer(Me.components)
         CType(Me.sldBrightness, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.sldContrast, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -76,15 +76,15 @@ Partial Class VideoProcAmpForm
         Me.cmbRegFilter.Size = New System.Drawing.Size(296, 21)
         Me.cmbRegFilter.TabIndex = 1
         '
-        'RegFilterLabel
+        'lblRegFilter
         '
-        Me.RegFilterLabel.AutoSize = True
-        Me.RegFilterLabel.Enabled = False
-        Me.RegFilterLabel.Location = New System.Drawing.Point(8, 11)
-        Me.RegFilterLabel.Name = "lblRegFilter"
-        Me.RegFilterLabel.Size = New System.Drawing.Size(39, 13)
-        Me.RegFilterLabel.TabIndex = 0
-        Me.RegFilterLabel.Text = "Filter"
+        Me.lblRegFilter.AutoSize = True
+        Me.lblRegFilter.Enabled = False
+        Me.lblRegFilter.Location = New System.Drawing.Point(8, 11)
+        Me.lblRegFilter.Name = "lblRegFilter"
+        Me.lblRegFilter.Size = New System.Drawing.Size(39, 13)
+        Me.lblRegFilter.TabIndex = 0
+        Me.lblRegFilter.Text = "Filter"
         '
         'lblBrightness
         '
@@ -124,15 +124,15 @@ Partial Class VideoProcAmpForm
         Me.sldContrast.TickFrequency = 15
         Me.sldContrast.TickStyle = System.Windows.Forms.TickStyle.None
         '
-        'ContrastLabel
+        'lblContrast
         '
-        Me.ContrastLabel.AutoSize = True
-        Me.ContrastLabel.Enabled = False
-        Me.ContrastLabel.Location = New System.Drawing.Point(8, 76)
-        Me.ContrastLabel.Name = "lblContrast"
-        Me.ContrastLabel.Size = New System.Drawing.Size(47, 13)
-        Me.ContrastLabel.TabIndex = 5
-        Me.ContrastLabel.Text = "Contrast"
+        Me.lblContrast.AutoSize = True
+        Me.lblContrast.Enabled = False
+        Me.lblContrast.Location = New System.Drawing.Point(8, 76)
+        Me.lblContrast.Name = "lblContrast"
+        Me.lblContrast.Size = New System.Drawing.Size(47, 13)
+        Me.lblContrast.TabIndex = 5
+        Me.lblContrast.Text = "Contrast"
         '
         'sldSaturation
         '
@@ -148,15 +148,15 @@ Partial Class VideoProcAmpForm
         Me.sldSaturation.TickFrequency = 15
         Me.sldSaturation.TickStyle = System.Windows.Forms.TickStyle.None
         '
-        'SaturationLabel
+        'lblSaturation
         '
-        Me.SaturationLabel.AutoSize = True
-        Me.SaturationLabel.Enabled = False
-        Me.SaturationLabel.Location = New System.Drawing.Point(8, 108)
-        Me.SaturationLabel.Name = "lblSaturation"
-        Me.SaturationLabel.Size = New System.Drawing.Size(56, 13)
-        Me.SaturationLabel.TabIndex = 8
-        Me.SaturationLabel.Text = "Saturation"
+        Me.lblSaturation.AutoSize = True
+        Me.lblSaturation.Enabled = False
+        Me.lblSaturation.Location = New System.Drawing.Point(8, 108)
+        Me.lblSaturation.Name = "lblSaturation"
+        Me.lblSaturation.Size = New System.Drawing.Size(56, 13)
+        Me.lblSaturation.TabIndex = 8
+        Me.lblSaturation.Text = "Saturation"
         '
         'sldHue
         '
@@ -226,35 +226,35 @@ Partial Class VideoProcAmpForm
         Me.txtContrast.TabIndex = 7
         Me.txtContrast.Text = ""
         '
-        'SaturationTextBox
+        'txtSaturation
         '
-        Me.SaturationTextBox.Enabled = False
-        Me.SaturationTextBox.Location = New System.Drawing.Point(328, 106)
-        Me.SaturationTextBox.Name = "txtSaturation"
-        Me.SaturationTextBox.ReadOnly = True
-        Me.SaturationTextBox.Size = New System.Drawing.Size(40, 20)
-        Me.SaturationTextBox.TabIndex = 10
-        Me.SaturationTextBox.Text = ""
+        Me.txtSaturation.Enabled = False
+        Me.txtSaturation.Location = New System.Drawing.Point(328, 106)
+        Me.txtSaturation.Name = "txtSaturation"
+        Me.txtSaturation.ReadOnly = True
+        Me.txtSaturation.Size = New System.Drawing.Size(40, 20)
+        Me.txtSaturation.TabIndex = 10
+        Me.txtSaturation.Text = ""
         '
-        'HueTextBox
+        'txtHue
         '
-        Me.HueTextBox.Enabled = False
-        Me.HueTextBox.Location = New System.Drawing.Point(328, 138)
-        Me.HueTextBox.Name = "txtHue"
-        Me.HueTextBox.ReadOnly = True
-        Me.HueTextBox.Size = New System.Drawing.Size(40, 20)
-        Me.HueTextBox.TabIndex = 13
-        Me.HueTextBox.Text = ""
+        Me.txtHue.Enabled = False
+        Me.txtHue.Location = New System.Drawing.Point(328, 138)
+        Me.txtHue.Name = "txtHue"
+        Me.txtHue.ReadOnly = True
+        Me.txtHue.Size = New System.Drawing.Size(40, 20)
+        Me.txtHue.TabIndex = 13
+        Me.txtHue.Text = ""
         '
-        'SharpnessTextBox
+        'txtSharpness
         '
-        Me.SharpnessTextBox.Enabled = False
-        Me.SharpnessTextBox.Location = New System.Drawing.Point(328, 170)
-        Me.SharpnessTextBox.Name = "txtSharpness"
-        Me.SharpnessTextBox.ReadOnly = True
-        Me.SharpnessTextBox.Size = New System.Drawing.Size(40, 20)
-        Me.SharpnessTextBox.TabIndex = 15
-        Me.SharpnessTextBox.Text = ""
+        Me.txtSharpness.Enabled = False
+        Me.txtSharpness.Location = New System.Drawing.Point(328, 170)
+        Me.txtSharpness.Name = "txtSharpness"
+        Me.txtSharpness.ReadOnly = True
+        Me.txtSharpness.Size = New System.Drawing.Size(40, 20)
+        Me.txtSharpness.TabIndex = 15
+        Me.txtSharpness.Text = ""
         '
         'cmdRestoreDefaults
         '
@@ -266,15 +266,15 @@ Partial Class VideoProcAmpForm
         Me.cmdRestoreDefaults.TabIndex = 16
         Me.cmdRestoreDefaults.Text = "Restore Defaults"
         '
-        'RestoreLastSavedButton
+        'cmdRestoreLastSaved
         '
-        Me.RestoreLastSavedButton.Enabled = False
-        Me.RestoreLastSavedButton.FlatStyle = System.Windows.Forms.FlatStyle.System
-        Me.RestoreLastSavedButton.Location = New System.Drawing.Point(200, 208)
-        Me.RestoreLastSavedButton.Name = "cmdRestoreLastSaved"
-        Me.RestoreLastSavedButton.Size = New System.Drawing.Size(120, 24)
-        Me.RestoreLastSavedButton.TabIndex = 17
-        Me.RestoreLastSavedButton.Text = "Restore Last Saved"
+        Me.cmdRestoreLastSaved.Enabled = False
+        Me.cmdRestoreLastSaved.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.cmdRestoreLastSaved.Location = New System.Drawing.Point(200, 208)
+        Me.cmdRestoreLastSaved.Name = "cmdRestoreLastSaved"
+        Me.cmdRestoreLastSaved.Size = New System.Drawing.Size(120, 24)
+        Me.cmdRestoreLastSaved.TabIndex = 17
+        Me.cmdRestoreLastSaved.Text = "Restore Last Saved"
         '
         'timStartup
         '
@@ -285,7 +285,7 @@ Partial Class VideoProcAmpForm
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(378, 241)
-        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.RestoreLastSavedButton, Me.cmdRestoreDefaults, Me.SharpnessTextBox, Me.HueTextBox, Me.SaturationTextBox, Me.txtContrast, Me.txtBrightness, Me.sldSharpness, Me.lblSharpness, Me.lblHue, Me.SaturationLabel, Me.ContrastLabel, Me.lblBrightness, Me.RegFilterLabel, Me.sldHue, Me.sldSaturation, Me.sldContrast, Me.sldBrightness, Me.cmbRegFilter})
+        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.cmdRestoreLastSaved, Me.cmdRestoreDefaults, Me.txtSharpness, Me.txtHue, Me.txtSaturation, Me.txtContrast, Me.txtBrightness, Me.sldSharpness, Me.lblSharpness, Me.lblHue, Me.lblSaturation, Me.lblContrast, Me.lblBrightness, Me.lblRegFilter, Me.sldHue, Me.sldSaturation, Me.sldContrast, Me.sldBrightness, Me.cmbRegFilter})
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.Icon = CType(resources.GetObject(""), System.Drawing.Icon)
         Me.MaximizeBox = False

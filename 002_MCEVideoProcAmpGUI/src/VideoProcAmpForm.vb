@@ -54,7 +54,7 @@ Public Class VideoProcAmpForm
 
         Me.Enabled = True
 
-        Me.RegFilterLabel.Enabled = True
+        Me.lblRegFilter.Enabled = True
         Me.cmbRegFilter.Enabled = True
 
         strLastFilter = CStr(MachineRegistry.GetRegistryValue("Filter", ""))
@@ -83,7 +83,7 @@ Public Class VideoProcAmpForm
             End If
         End With
     End Sub
-    Private Sub cmdRestoreLastSaved_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles RestoreLastSavedButton.Click
+    Private Sub cmdRestoreLastSaved_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdRestoreLastSaved.Click
         cmbRegFilter_SelectedIndexChanged(eventSender, eventArgs)
     End Sub
     Private Sub cmdRestoreDefaults_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdRestoreDefaults.Click
@@ -99,7 +99,7 @@ Public Class VideoProcAmpForm
     End Sub
 
     Private Sub sldHue_ValueChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles sldHue.ValueChanged
-        Me.HueTextBox.Text = CStr(Me.sldHue.Value)
+        Me.txtHue.Text = CStr(Me.sldHue.Value)
         SetPropertyValue(Me.sldHue, (lcHue))
     End Sub
     Private Sub sldContrast_ValueChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles sldContrast.ValueChanged
@@ -107,11 +107,11 @@ Public Class VideoProcAmpForm
         SetPropertyValue(Me.sldContrast, (lcContrast))
     End Sub
     Private Sub sldSaturation_ValueChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles sldSaturation.ValueChanged
-        Me.SaturationTextBox.Text = CStr(Me.sldSaturation.Value)
+        Me.txtSaturation.Text = CStr(Me.sldSaturation.Value)
         SetPropertyValue(Me.sldSaturation, (lcSaturation))
     End Sub
     Private Sub sldSharpness_ValueChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles sldSharpness.ValueChanged
-        Me.SharpnessTextBox.Text = CStr(Me.sldSharpness.Value)
+        Me.txtSharpness.Text = CStr(Me.sldSharpness.Value)
         SetPropertyValue(Me.sldSharpness, (lcSharpness))
     End Sub
 #End Region
