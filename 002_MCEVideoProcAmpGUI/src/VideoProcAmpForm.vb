@@ -23,7 +23,7 @@ Public Class VideoProcAmpForm
     End Sub
 
 
-#Region " Reference Counters "
+#Region " Property Indexes "
     Const lcBrightness As Integer = 0
     Const lcContrast As Integer = 1
     Const lcHue As Integer = 2
@@ -37,8 +37,8 @@ Public Class VideoProcAmpForm
 
 
     Private Sub timStartup_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles timStartup.Tick
-        Dim i As IFilterClass
-        Dim j As New FilterCatEnumerator
+        Dim filterClass As IFilterClass
+        Dim filterEnumerator As New FilterCatEnumerator
         Dim strLastFilter As String
         Dim k As Long
 
@@ -48,9 +48,9 @@ Public Class VideoProcAmpForm
         System.Windows.Forms.Application.DoEvents()
 
         Me.Enabled = False
-        For Each i In j.Category("VideoProcAmp")
-            Me.cmbRegFilter.Items.Add(i.Name)
-        Next i
+        For Each filterClass In filterEnumerator.Category("VideoProcAmp")
+            Me.cmbRegFilter.Items.Add(filterClass.Name)
+        Next filterClass
 
         Me.Enabled = True
 
@@ -95,24 +95,24 @@ Public Class VideoProcAmpForm
     End Sub
     Private Sub sldBrightness_ValueChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles sldBrightness.ValueChanged
         Me.txtBrightness.Text = CStr(Me.sldBrightness.Value)
-        SetPropertyValue(Me.sldBrightness, (lcBrightness))
+        SetPropertyValue(Me.sldBrightness, lcBrightness)
     End Sub
 
     Private Sub sldHue_ValueChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles sldHue.ValueChanged
         Me.txtHue.Text = CStr(Me.sldHue.Value)
-        SetPropertyValue(Me.sldHue, (lcHue))
+        SetPropertyValue(Me.sldHue, lcHue)
     End Sub
     Private Sub sldContrast_ValueChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles sldContrast.ValueChanged
         Me.txtContrast.Text = CStr(Me.sldContrast.Value)
-        SetPropertyValue(Me.sldContrast, (lcContrast))
+        SetPropertyValue(Me.sldContrast, lcContrast)
     End Sub
     Private Sub sldSaturation_ValueChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles sldSaturation.ValueChanged
         Me.txtSaturation.Text = CStr(Me.sldSaturation.Value)
-        SetPropertyValue(Me.sldSaturation, (lcSaturation))
+        SetPropertyValue(Me.sldSaturation, lcSaturation)
     End Sub
     Private Sub sldSharpness_ValueChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles sldSharpness.ValueChanged
         Me.txtSharpness.Text = CStr(Me.sldSharpness.Value)
-        SetPropertyValue(Me.sldSharpness, (lcSharpness))
+        SetPropertyValue(Me.sldSharpness, lcSharpness)
     End Sub
 #End Region
 
@@ -120,15 +120,15 @@ Public Class VideoProcAmpForm
     ' Opens the chosen filter and sets each slider to its range, default and value: the one last saved when
     ' this filter is the one saved (saved values may lie outside another device's range), else the device's.
     Private Sub cmbRegFilter_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-        Dim i As IFilterClass
+        Dim filterClass As IFilterClass
         Dim graph As New QuartzTypeLib.FilgraphManager
         Dim ctl As System.Windows.Forms.Control
         Dim blnSavedFilter As Boolean = (MachineRegistry.GetRegistryValue("Filter", "") = Me.cmbRegFilter.Text)
 
-        For Each i In CType(New FilterCatEnumerator, IFilterCategory).Category("VideoProcAmp")
-            If i.Name = Me.cmbRegFilter.Text Then
+        For Each filterClass In New FilterCatEnumerator().Category("VideoProcAmp")
+            If filterClass.Name = Me.cmbRegFilter.Text Then
                 m_PropertyInfo = New VideoProcAmpInfo
-                CType(m_PropertyInfo, IAMPropertyInfo).SetFilter(CType(i.Create(graph), QuartzTypeLib.IFilterInfo))
+                CType(m_PropertyInfo, IAMPropertyInfo).SetFilter(CType(filterClass.Create(graph), QuartzTypeLib.IFilterInfo))
 
                 m_SendingCommand = True
                 SetSliderFromDevice(Me.sldBrightness, lcBrightness, "Brightness", blnSavedFilter)
@@ -150,7 +150,7 @@ Public Class VideoProcAmpForm
                 Next ctl
                 Exit For
             End If
-        Next i
+        Next filterClass
     End Sub
 
     Private Sub SetSliderFromDevice(ByVal slider As System.Windows.Forms.TrackBar, ByVal lProperty As Integer, ByVal strValueName As String, ByVal blnSavedFilter As Boolean)
